@@ -1,0 +1,3 @@
+Public Class WaitForm1
+
+End Class
