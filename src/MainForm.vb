@@ -69,9 +69,10 @@ Public Class MainForm
             ' Maps the adapter's default "Table" name to "StockFile", the name read back on the
             ' next lines.
             da.TableMappings.Add("Table", "StockFile")
+            DtSet.Reset()
             da.Fill(DtSet)
             txtStatus.Caption = "Rows imported: " & CStr(DtSet.Tables("StockFile").Rows.Count)
-            Dim file As String = String.Format("{0}\Images\Success.png", System.Environment.CurrentDirectory)
+            Dim file As String = String.Format("{0}/Images/Success.png", System.Environment.CurrentDirectory)
             txtStatus.Glyph = System.Drawing.Image.FromFile(file)
             oledbConn.Close()
             ' This runs on the worker thread, so OpenStockForm hands itself over to the UI thread.
@@ -80,7 +81,7 @@ Public Class MainForm
 
         Catch ex As Exception
             txtStatus.Caption = "No rows imported"
-            Dim file As String = String.Format("{0}\Images\Fail.png", System.Environment.CurrentDirectory)
+            Dim file As String = String.Format("{0}/Images/Fail.png", System.Environment.CurrentDirectory)
             txtStatus.Glyph = System.Drawing.Image.FromFile(file)
             SplashScreenManager1.CloseWaitForm()
 
