@@ -9,6 +9,7 @@ Partial Class frmBarcodes
         '
         'DataGridView1
         '
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.ReadOnly = True

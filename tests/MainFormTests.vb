@@ -96,17 +96,13 @@ Public Class MainFormTests
     <Fact>
     Public Sub LoadData_ShowsEachWorkbooksOwnRows()
         Using main = ShowMain()
-            Load(main, "Stock3.xls")
-            Assert.Equal("Rows imported: 3", main.txtStatus.Caption)
-            Dim stock = Assert.IsType(Of frmBarcodes)(Assert.Single(main.MdiChildren))
-            Assert.Equal(3, CType(stock.DataGridView1.DataSource, DataTable).Rows.Count)
-            Assert.Equal("Pen", stock.DataGridView1.Rows(0).Cells("Item").Value)
-
-            Load(main, "Stock2.xlsx")
-            Assert.Equal("Rows imported: 2", main.txtStatus.Caption)
-            stock = Assert.IsType(Of frmBarcodes)(Assert.Single(main.MdiChildren))
-            Assert.Equal(2, CType(stock.DataGridView1.DataSource, DataTable).Rows.Count)
-            Assert.Equal("Cup", stock.DataGridView1.Rows(0).Cells("Item").Value)
+            For Each workbook In {("Stock3.xls", 3, "Pen"), ("Stock2.xlsx", 2, "Cup")}
+                Load(main, workbook.Item1)
+                Assert.Equal("Rows imported: " & workbook.Item2, main.txtStatus.Caption)
+                Dim stock = Assert.IsType(Of frmBarcodes)(Assert.Single(main.MdiChildren))
+                Assert.Equal(workbook.Item2, CType(stock.DataGridView1.DataSource, DataTable).Rows.Count)
+                Assert.Equal(workbook.Item3, stock.DataGridView1.Rows(0).Cells("Item").Value)
+            Next
         End Using
     End Sub
 
