@@ -1,6 +1,3 @@
-Imports System.Globalization
-Imports UniBarcodeLite
-
 Public Class MainFormTests
 
     ' Pumps the UI until the condition holds, for at most ten seconds.
@@ -64,7 +61,7 @@ Public Class MainFormTests
         Using main = ShowMain()
             WaitFor(Function() main.txtDateTime.Caption <> "")
             Dim first = main.txtDateTime.Caption
-            Dim shown = DateTime.ParseExact(first, "dd/MM/yyyy HH:mm:ss", CultureInfo.InvariantCulture)
+            Dim shown = DateTime.ParseExact(first, "dd/MM/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             Assert.InRange((Now - shown).TotalSeconds, 0, 5)
             WaitFor(Function() main.txtDateTime.Caption <> first)
         End Using
