@@ -71,22 +71,29 @@ Public Class MainForm
             da.TableMappings.Add("Table", "StockFile")
             DtSet.Reset()
             da.Fill(DtSet)
-            txtStatus.Caption = "Rows imported: " & CStr(DtSet.Tables("StockFile").Rows.Count)
-            Dim file As String = String.Format("{0}/Images/Success.png", System.Environment.CurrentDirectory)
-            txtStatus.Glyph = System.Drawing.Image.FromFile(file)
+            Me.Invoke(Sub() txtStatus.Caption = "Rows imported: " & CStr(DtSet.Tables("StockFile").Rows.Count))
+            Dim file As String = String.Format("{0}/Images/Success.png", AppDomain.CurrentDomain.BaseDirectory)
+            Me.Invoke(Sub() ReplaceStatusGlyph(file))
             oledbConn.Close()
             ' This runs on the worker thread, so OpenStockForm hands itself over to the UI thread.
             OpenStockForm()
             SplashScreenManager1.CloseWaitForm()
 
         Catch ex As Exception
-            txtStatus.Caption = "No rows imported"
-            Dim file As String = String.Format("{0}/Images/Fail.png", System.Environment.CurrentDirectory)
-            txtStatus.Glyph = System.Drawing.Image.FromFile(file)
+            Me.Invoke(Sub() txtStatus.Caption = "No rows imported")
+            Dim file As String = String.Format("{0}/Images/Fail.png", AppDomain.CurrentDomain.BaseDirectory)
+            Me.Invoke(Sub() ReplaceStatusGlyph(file))
             SplashScreenManager1.CloseWaitForm()
 
         End Try
 
+    End Sub
+
+    ' Runs on the UI thread. The replaced image is disposed, which frees its file too.
+    Private Sub ReplaceStatusGlyph(file As String)
+        Dim previous As Image = txtStatus.Glyph
+        txtStatus.Glyph = System.Drawing.Image.FromFile(file)
+        If previous IsNot Nothing Then previous.Dispose()
     End Sub
 
     Public Sub OpenStockForm()
@@ -133,11 +140,11 @@ Public Class MainForm
     End Sub
 
     Private Sub WorkerTimer_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles WorkerTimer.DoWork
-        txtDateTime.Caption = Format(Now, "dd/MM/yyyy HH:mm:ss")
         System.Threading.Thread.Sleep(500)
     End Sub
 
     Private Sub WorkerTimer_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles WorkerTimer.RunWorkerCompleted
+        txtDateTime.Caption = Format(Now, "dd/MM/yyyy HH:mm:ss")
         ' Restarting from the completed event makes a loop that refreshes the clock about every
         ' 500 ms.
         WorkerTimer.RunWorkerAsync()

@@ -11,6 +11,8 @@ Public Class MainFormTests
     End Sub
 
     Private Shared Function ShowMain() As MainForm
+        ' As under a debugger: a control touched off its own thread throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         Dim main As New MainForm()
         main.Show()
         Application.DoEvents()
@@ -38,7 +40,10 @@ Public Class MainFormTests
     End Sub
 
     Private Shared Sub Load(main As MainForm, workbook As String)
-        Answer("Open", IO.Path.GetFullPath("data/" & workbook))
+        Dim folder = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data")
+        Answer("Open", IO.Path.Combine(folder, workbook))
+        ' The Windows open dialog leaves the current directory at the picked file's folder.
+        Environment.CurrentDirectory = folder
         Click(main, "Load Data")
         WaitFor(Function() Not main.WorkerLoadStockfile.IsBusy)
         Assert.Empty(Application.OpenForms.OfType(Of WaitForm1)())
@@ -59,11 +64,14 @@ Public Class MainFormTests
     <Fact>
     Public Sub Clock_ShowsTimeAndMoves()
         Using main = ShowMain()
+            Dim errors As New List(Of Exception)
+            AddHandler main.WorkerTimer.RunWorkerCompleted, Sub(sender, e) errors.Add(e.Error)
             WaitFor(Function() main.txtDateTime.Caption <> "")
             Dim first = main.txtDateTime.Caption
             Dim shown = DateTime.ParseExact(first, "dd/MM/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             Assert.InRange((Now - shown).TotalSeconds, 0, 5)
             WaitFor(Function() main.txtDateTime.Caption <> first)
+            Assert.All(errors, Sub(e) Assert.Null(e))
         End Using
     End Sub
 
