@@ -71,7 +71,7 @@ Public Class MainForm
             da.TableMappings.Add("Table", "StockFile")
             DtSet.Reset()
             da.Fill(DtSet)
-            Me.Invoke(Sub() txtStatus.Caption = "Rows imported: " & CStr(DtSet.Tables("StockFile").Rows.Count))
+            Me.Invoke(Sub() txtStatus.Caption = "Rows imported: " & DtSet.Tables("StockFile").Rows.Count)
             Dim file As String = String.Format("{0}/Images/Success.png", AppDomain.CurrentDomain.BaseDirectory)
             Me.Invoke(Sub() ReplaceStatusGlyph(file))
             oledbConn.Close()
